@@ -1,0 +1,11 @@
+using System;
+
+namespace WebApiSyncClient.Exceptions
+{
+    /// <summary>
+    /// Marker exception with no members, only its type tells it apart.
+    /// </summary>
+    public class AuthorizationException:Exception
+    {
+    }
+}

@@ -1,0 +1,10 @@
+namespace WebApiSyncClient.Models
+{
+    /// <summary>
+    /// Response body that carries only a message.
+    /// </summary>
+    public class ResponseContent
+    {
+        public string Message { get; set; }
+    }
+}

@@ -1,0 +1,236 @@
+Imports System.Runtime.InteropServices
+''' <summary>
+''' Wraps the CT-API functions of a driver library loaded at run time. Handles and addresses are
+''' held in 32-bit Integers, so this works only in a 32-bit process.
+''' </summary>
+Public Class CardTerminal
+    Private Delegate Function Init(ByVal ctn As Integer, ByVal port As Integer) As Byte
+    Private Delegate Function Close(ByVal ctn As Integer) As Byte
+    ''' <summary>
+    ''' cmd and resp are raw addresses. lenr is in/out: the buffer size on entry, the received
+    ''' byte count on return.
+    ''' </summary>
+    Private Delegate Function Data(ByVal ctn As Integer, ByRef dad As Integer, ByRef sad As Integer, ByVal lenc As Integer, ByVal cmd As Integer, ByRef lenr As Integer, ByVal resp As Integer) As Byte
+
+    ' Adresse der Funktion über GetProcAddress holen
+    Private Declare Function GetProcAddress Lib "kernel32" Alias "GetProcAddress" (ByVal ModuleHandle As Integer, ByVal ProcName As String) As IntPtr
+
+    ' Die DLL wird vom Betriebssystem geladen. 2 Möglichkeiten
+    '    statisch (DllImport) oder
+    '    dynamisch (LoadLibrary)
+    ' Dynamisch laden
+    Private Declare Auto Function LoadLibrary Lib "kernel32" (ByVal LibFilePath As String) As Integer
+    Private Declare Function FreeLibrary Lib "kernel32" (ByVal ModuleHandle As Integer) As Integer 'free lib
+
+    'copy command to memory for dll to read
+    Private Declare Sub copymemory Lib "kernel32" Alias "RtlMoveMemory" (ByVal hpvDest As Integer, ByVal hpvSource As Integer, ByVal cbCopy As Integer)
+
+    ' Nach dem Laden der DLL wird die Adresse (Handle) gemerkt
+    Private ModuleHandle As Integer
+
+    Public Enum enMode
+        Mobil
+        Stationaer
+    End Enum
+
+    ''' <summary>
+    ''' A failed load leaves ModuleHandle at 0 without raising an error. The failure shows only
+    ''' at the first CT_ call, when no function address is found.
+    ''' </summary>
+    Public Sub New(ByVal fileName As String)
+        ModuleHandle = LoadLibrary(fileName)
+    End Sub
+
+    Private Overloads Function CT_Init(ByVal ctn As Integer, ByVal port As Integer) As Byte
+        Dim lpProcAddress As IntPtr
+
+        ' Pointer auf die DLL-Funktion Ermitteln
+        lpProcAddress = GetProcAddress(ModuleHandle, "CT_init")
+        ' Funktion Ausführen
+        Dim delFunction As System.Delegate = Marshal.GetDelegateForFunctionPointer(lpProcAddress, GetType(Init))
+
+        Dim rValue As Object
+        ' Funktion aufrufen indem die Laufzeit (Runtime) aktiviert wird.
+        rValue = delFunction.DynamicInvoke(ctn, port)
+        ' das Ergebnis in ein Byte konvertieren
+        Return rValue
+    End Function
+
+    Private Overloads Function CT_close(ByVal ctn As Integer) As Byte
+        Dim lpProcAddress As IntPtr
+
+        ' Pointer auf die DLL-Funktion Ermitteln
+        lpProcAddress = GetProcAddress(ModuleHandle, "CT_close")
+        ' Funktion Ausführen
+        Dim delFunction As System.Delegate = Marshal.GetDelegateForFunctionPointer(lpProcAddress, GetType(Close))
+
+        Dim rValue As Object
+        ' Funktion aufrufen indem die Laufzeit (Runtime) aktiviert wird.
+        rValue = delFunction.DynamicInvoke(ctn)
+        ' das Ergebnis in ein Byte konvertieren
+        Return rValue
+    End Function
+
+    Private Overloads Function CT_data(ByVal ctn As Integer, ByRef dad As Integer, _
+                                       ByRef sad As Integer, ByVal lenc As Integer, _
+                                       ByRef cmd() As Byte, ByRef lenr As Integer, ByRef resp() As Byte) As Byte
+        Dim lpProcAddress As IntPtr
+
+        Dim rValue As Object
+        Dim targs(6) As Object
+        Dim respCH(1) As Byte
+
+
+        ' The call specifies SW1,SW2, two bytes.
+
+        ' Pointer auf die DLL-Funktion Ermitteln
+        lpProcAddress = GetProcAddress(ModuleHandle, "CT_data")
+        ' Funktion Ausführen
+        Dim delFunction As System.Delegate = Marshal.GetDelegateForFunctionPointer(lpProcAddress, GetType(Data))
+
+        targs(0) = ctn
+        targs(1) = dad
+        targs(2) = sad
+        targs(3) = lenc
+        targs(4) = VarPtr(cmd)
+        ' DynamicInvoke writes the driver's ByRef results back into targs, so the received
+        ' length is copied out of targs(5) after the call.
+        targs(5) = lenr
+        targs(6) = VarPtr(resp)
+        ' Funktion aufrufen indem die Laufzeit (Runtime) aktiviert wird.
+        rValue = delFunction.DynamicInvoke(targs)
+        ' das Ergebnis in ein Byte konvertieren
+        lenr = targs(5)
+        Return rValue
+
+    End Function
+
+    ' Rückgabe der Speicheradresse eines Objekts
+    Function VarPtr(ByVal e As Object) As Integer
+        Dim gc As GCHandle = GCHandle.Alloc(e, GCHandleType.Pinned)
+        VarPtr = gc.AddrOfPinnedObject.ToInt32
+        gc.Free()
+    End Function
+
+    ''' <summary>
+    ''' Port must be set first, because 0 is rejected. The same Ctn must be kept for every later
+    ''' Request and for CloseReader, since all calls pass _ctn.
+    ''' </summary>
+    Public Function InitReader() As Integer
+        Dim result As Integer
+
+        If Port = 0 Then
+            Throw New Exception("Es ist ein Fehler beim Initialisieren des Kartenlesers aufgetreten: Kein Port angegeben.")
+        End If
+
+        result = CT_Init(_ctn, Me.Port)
+
+        Return result
+    End Function
+
+    Public Function CloseReader() As Integer
+        Dim result As Integer
+
+        result = CT_close(_ctn)
+
+        Return result
+    End Function
+
+    'Card terminal modus (mobil or stationaer)
+    Public Property Modus As enMode = enMode.Stationaer
+    Private _ctn As Integer = 0
+    Private _port As Integer = 0
+
+    Public Property Port As Integer
+        Get
+            Return _port
+        End Get
+        Set(value As Integer)
+            _port = value
+        End Set
+    End Property
+
+    Public Property Ctn As Integer
+        Get
+            Return _ctn
+        End Get
+        Set(value As Integer)
+            _ctn = value
+        End Set
+    End Property
+
+    Public Function Request(ByVal cmd As CommandCollection.CommandListEnumeration) As Byte()
+        Dim resp As Byte() = Nothing
+
+        resp = Request(CardReader.CommandCollection.Command(cmd), CommandCollection.DefaultTarget(cmd))
+
+        Return resp
+    End Function
+
+    ''' <summary>
+    ''' Sends cmd and collects the reply, including the two trailing status bytes. While the
+    ''' reply ends in 0x61 0x00, cmd is resent with bytes 2 and 3 set from the length received
+    ''' so far, and the new part is appended. cmd needs at least four bytes and is changed in
+    ''' place. For the enum overload it is the shared array in CommandCollection.
+    ''' </summary>
+    Public Function Request(ByVal cmd As Byte(), ByVal dest As CommandCollection.CommandDestination) As Byte()
+        Const CMD_BUFFER_LEN As Integer = 2048
+        Dim responseBuffer As Byte()
+        Dim response As Byte() = Nothing
+        Dim responseLength As Integer = CMD_BUFFER_LEN
+        Dim contentLength As Integer = 0
+        Dim rc As Integer
+
+        Do
+            ' An upper bound of 2048 gives 2049 bytes, one more than responseLength announces
+            ' to the driver.
+            ReDim responseBuffer(CMD_BUFFER_LEN)
+            If Not response Is Nothing Then
+                ' Example: 258 bytes received so far gives bytes 1 and 2.
+                cmd(2) = response.Length / 256
+                cmd(3) = response.Length Mod 256
+            End If
+            ' The destination address is the enum value (ICC 0, CT 1). Source address 2 is the
+            ' host.
+            rc = CT_data(_ctn, CInt(dest), 2, cmd.Length, cmd, responseLength, responseBuffer)
+            ' Any nonzero return counts as failure and adds no bytes.
+            If rc Then
+                ReDim responseBuffer(-1)
+            Else            ' gelesene daten ausgeben
+                ReDim Preserve responseBuffer(responseLength - 1)
+            End If
+            response = MergeData(response, responseBuffer)
+            If response.Length > 0 Then
+                ' The last two bytes are read as one number. For example, 0x90 0x00 gives
+                ' 0x9000, which ends the loop. An empty reply gives 0 and also ends it.
+                contentLength = response(response.Length - 2) * 256 + response(response.Length - 1)
+            Else
+                contentLength = 0
+            End If
+        Loop While contentLength = &H6100
+
+        Return response
+    End Function
+
+    ''' <summary>
+    ''' Appends array2 to array1. A Nothing array1 yields a copy of array2. array2 must not be
+    ''' Nothing.
+    ''' </summary>
+    Private Function MergeData(ByVal array1 As Byte(), ByVal array2 As Byte()) As Byte()
+        Dim target As Integer
+
+        If array1 Is Nothing Then
+            ReDim array1(0 To array2.Length - 1)
+            target = 0
+        Else
+            target = array1.Length + 1
+            ReDim Preserve array1(0 To array1.Length + array2.Length)
+        End If
+        For i As Integer = 0 To array2.Length - 1
+            array1(i + target) = array2(i)
+        Next
+
+        Return array1
+    End Function
+
+End Class
