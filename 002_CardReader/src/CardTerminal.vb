@@ -187,7 +187,7 @@ Public Class CardTerminal
             ReDim responseBuffer(CMD_BUFFER_LEN)
             If Not response Is Nothing Then
                 ' Example: 258 bytes received so far gives bytes 1 and 2.
-                cmd(2) = response.Length / 256
+                cmd(2) = response.Length \ 256
                 cmd(3) = response.Length Mod 256
             End If
             ' The destination address is the enum value (ICC 0, CT 1). Source address 2 is the
@@ -223,14 +223,85 @@ Public Class CardTerminal
             ReDim array1(0 To array2.Length - 1)
             target = 0
         Else
-            target = array1.Length + 1
-            ReDim Preserve array1(0 To array1.Length + array2.Length)
+            target = array1.Length
+            ReDim Preserve array1(0 To array1.Length + array2.Length - 1)
         End If
         For i As Integer = 0 To array2.Length - 1
             array1(i + target) = array2(i)
         Next
 
         Return array1
+    End Function
+
+    ''' <summary>
+    ''' Reads the card in the terminal under the progress dialog frmProcess. The dialog is shown
+    ''' modally while a worker thread runs the session, from InitReader to CloseReader. Returns
+    ''' the replies of the read commands joined, or Nothing after an error or a cancel.
+    ''' </summary>
+    Public Function ReadCard() As Byte()
+        Dim data As Byte() = Nothing
+        Using form As New frmProcess
+            Dim worker As New Threading.Thread(Sub() data = ReadCardSession(form))
+            worker.IsBackground = True
+            AddHandler form.Shown, Sub() worker.Start()
+            form.ShowDialog()
+            worker.Join()
+        End Using
+        Return data
+    End Function
+
+    Private Function ReadCardSession(ByVal form As frmProcess) As Byte()
+        Dim data As Byte() = Nothing
+        Dim opened As Boolean = False
+        Try
+            ReadCardStep(form, "Kartenleser wird geöffnet")
+            If InitReader() <> 0 Then Throw New Exception("Der Kartenleser konnte nicht geöffnet werden.")
+            opened = True
+            ReadCardStep(form, "Kartenleser wird zurückgesetzt", CommandCollection.CommandListEnumeration.ResetCT)
+            ' A memory card (KVK) answers 90 00, a processor card (eGK) 90 01.
+            Dim card As Byte() = ReadCardStep(form, "Chipkarte wird angefordert", CommandCollection.CommandListEnumeration.InsertCard)
+            If card(card.Length - 1) = 0 Then
+                ReadCardStep(form, "Krankenversichertenkarte wird ausgewählt", CommandCollection.CommandListEnumeration.SelectKVK)
+                data = ReadCardStep(form, "Krankenversichertenkarte wird gelesen", CommandCollection.CommandListEnumeration.ReadKVK)
+            Else
+                ReadCardStep(form, "Gesundheitskarte wird ausgewählt", CommandCollection.CommandListEnumeration.SelectEGK)
+                data = ReadCardStep(form, "Persönliche Daten werden gelesen", CommandCollection.CommandListEnumeration.ReadEGK1)
+                data = MergeData(data, ReadCardStep(form, "Versicherungsdaten werden gelesen", CommandCollection.CommandListEnumeration.ReadEGK2))
+            End If
+            ReadCardStep(form, "Chipkarte wird ausgeworfen", CommandCollection.CommandListEnumeration.RemoveCard)
+            ReadCardStep(form, "Kartenleser wird geschlossen")
+        Catch ex As OperationCanceledException
+            data = Nothing
+        Catch ex As Exception
+            data = Nothing
+            form.ShowError(ex.Message)
+            ' The dialog's button, now "Ok", sets Canceled and closes the dialog itself.
+            Do Until form.Canceled
+                Threading.Thread.Sleep(50)
+            Loop
+            If opened Then CloseReader()
+            Return data
+        End Try
+        If opened Then CloseReader()
+        form.SetbCanceled(True)
+        form.CloseForm()
+        Return data
+    End Function
+
+    ''' <summary>
+    ''' One step of ReadCard: stops once the dialog is canceled, reports the step and sends the
+    ''' command, if any. A reply that does not end in 90 xx is an error.
+    ''' </summary>
+    Private Function ReadCardStep(ByVal form As frmProcess, ByVal message As String, Optional ByVal cmd As CommandCollection.CommandListEnumeration? = Nothing) As Byte()
+        If form.Canceled Then Throw New OperationCanceledException
+        form.ShowMessage(message)
+        If cmd Is Nothing Then Return Nothing
+        Dim resp As Byte() = Request(cmd.Value)
+        If resp.Length < 2 OrElse resp(resp.Length - 2) <> &H90 Then
+            If cmd = CommandCollection.CommandListEnumeration.InsertCard Then Throw New Exception("Es wurde keine Chipkarte gefunden.")
+            Throw New Exception(message & ": Fehler " & BitConverter.ToString(resp))
+        End If
+        Return resp
     End Function
 
 End Class
