@@ -19,7 +19,7 @@ for proj in */tests/*.*proj; do
     mono=mono
   fi
   lib=$PWD/.build/lib64; [ $mono = mono32 ] && lib=$PWD/.build/lib32
-  out=$(LD_LIBRARY_PATH=$lib $mono "$runner" "$dll" -noshadow 2>&1); echo "$out"
+  LD_LIBRARY_PATH=$lib $mono "$runner" "$dll" -noshadow > .build/tests.out 2>&1; out=$(cat .build/tests.out); echo "$out"
   line=$(grep -o 'Total: [0-9]*, Errors: [0-9]*, Failed: [0-9]*, Skipped: [0-9]*' <<<"$out" | tail -1)
   if [ -z "$line" ]; then failed=$((failed + 1)); continue; fi
   read -r t e f s < <(grep -o '[0-9]\+' <<<"$line" | tr '\n' ' ')

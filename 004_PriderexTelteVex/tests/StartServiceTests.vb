@@ -26,15 +26,20 @@ Public Class StartServiceTests
                 End SyncLock
             End Sub
         sql.BeginOutputReadLine()
-        Do Until SqlSaid("listening")
-            Threading.Thread.Sleep(50)
-        Loop
+        SqlSaid("listening")
     End Sub
 
+    ''' <summary>
+    ''' Waits up to ten seconds for the stand-in to print text.
+    ''' </summary>
     Private Function SqlSaid(ByVal text As String) As Boolean
-        SyncLock sqlOutput
-            Return sqlOutput.ToString().Contains(text)
-        End SyncLock
+        For i = 1 To 200
+            SyncLock sqlOutput
+                If sqlOutput.ToString().Contains(text) Then Return True
+            End SyncLock
+            Threading.Thread.Sleep(50)
+        Next
+        Return False
     End Function
 
     Private Function StartService(ByVal state As String, ByVal ParamArray args As String()) As Integer

@@ -586,3 +586,753 @@ Public Enum enumUmsatz_Liste_Datei_ReportTyp
     <System.Runtime.Serialization.EnumMemberAttribute()>  _
     Datev = 5
 End Enum
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_AbschlussEintrag", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _AbschlussEintrag
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Abschluss_Liste_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Abschluss_Liste_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Abschluss_RechnungResponse", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Abschluss_RechnungResponse
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Abschluss_VerbindlichkeitsAbschlussResponse", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Abschluss_VerbindlichkeitsAbschlussResponse
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Abschluss_VerbindlichkeitsListeResponse", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Abschluss_VerbindlichkeitsListeResponse
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_AnkaufEintrag", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _AnkaufEintrag
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Ankauf_Liste_Monat_Datei_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Ankauf_Liste_Monat_Datei_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Ankauf_Liste_Monat_Datei_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Ankauf_Liste_Monat_Datei_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Ankauf_Liste_Monat_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Ankauf_Liste_Monat_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Ankauf_Liste_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Ankauf_Liste_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Ankauf_Zusammenfassung", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Ankauf_Zusammenfassung
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Bankverbindung", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Bankverbindung
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Benutzer", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Benutzer
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Dokument_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Dokument_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Dokument_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Dokument_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Einrichtung", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Einrichtung
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_EinrichtungBerechtigung", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _EinrichtungBerechtigung
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_EinrichtungKonditionen", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _EinrichtungKonditionen
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Einrichtung_Ankauf_Zusammenfassung_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Einrichtung_Ankauf_Zusammenfassung_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_EinrichtungsInfo", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _EinrichtungsInfo
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Gesamtrechnung_TP5", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Gesamtrechnung_TP5
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Klaerungs_Liste_Datei_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Klaerungs_Liste_Datei_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Klaerungs_Liste_Datei_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Klaerungs_Liste_Datei_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Klaerungs_Liste_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Klaerungs_Liste_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_KlaerungslistenEintrag", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _KlaerungslistenEintrag
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Kostenvoranschlag_TP5_A_Ausdruck_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Kostenvoranschlag_TP5_A_Ausdruck_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Kostenvoranschlag_TP5_A_Ausdruck_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Kostenvoranschlag_TP5_A_Ausdruck_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Leistung_TP5_A", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Leistung_TP5_A
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Leistung_TP5_A_Liste_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Leistung_TP5_A_Liste_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_OPListenEintrag", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _OPListenEintrag
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_OP_Liste_Datei_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _OP_Liste_Datei_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_OP_Liste_Datei_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _OP_Liste_Datei_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_OP_Liste_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _OP_Liste_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Position_TP5_A", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Position_TP5_A
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Rezept_Info", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Rezept_Info
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Rezept_TP5_A", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Rezept_TP5_A
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Rezept_TP5_A_Ausdruck_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Rezept_TP5_A_Ausdruck_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Rezept_TP5_A_Ausdruck_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Rezept_TP5_A_Ausdruck_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Rezept_TP5_A_Liste_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Rezept_TP5_A_Liste_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_SEPA_Prenotification", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _SEPA_Prenotification
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_SEPA_Prenotification_Liste_Datei_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _SEPA_Prenotification_Liste_Datei_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_SEPA_Prenotification_Liste_Datei_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _SEPA_Prenotification_Liste_Datei_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_SEPA_Prenotification_Liste_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _SEPA_Prenotification_Liste_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Sammelrechnung_Beleg_Etiketten_Ausdruck_Rechnungsdatum_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Sammelrechnung_Beleg_Etiketten_Ausdruck_Rechnungsdatum_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Sammelrechnung_Beleg_Etiketten_Ausdruck_Rechnungsdatum_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Sammelrechnung_Beleg_Etiketten_Ausdruck_Rechnungsdatum_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Sammelrechnung_Beleg_Etiketten_Ausdruck_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Sammelrechnung_Beleg_Etiketten_Ausdruck_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Sammelrechnung_Beleg_Etiketten_Ausdruck_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Sammelrechnung_Beleg_Etiketten_Ausdruck_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Sammelrechnung_TP5", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Sammelrechnung_TP5
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Sammelrechnung_TP5_Begleitzettel_Rechnungsdatum_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Sammelrechnung_TP5_Begleitzettel_Rechnungsdatum_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Sammelrechnung_TP5_Begleitzettel_Rechnungsdatum_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Sammelrechnung_TP5_Begleitzettel_Rechnungsdatum_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Sammelrechnung_TP5_Begleitzettel_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Sammelrechnung_TP5_Begleitzettel_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Sammelrechnung_TP5_Begleitzettel_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Sammelrechnung_TP5_Begleitzettel_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Sammelrechnung_TP5_Buchungsunterlage_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Sammelrechnung_TP5_Buchungsunterlage_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Sammelrechnung_TP5_Buchungsunterlage_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Sammelrechnung_TP5_Buchungsunterlage_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Sammelrechnung_TP5_Liste_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Sammelrechnung_TP5_Liste_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Sammelrechnung_TP5_Rechnung_Rechnungsdatum_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Sammelrechnung_TP5_Rechnung_Rechnungsdatum_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Sammelrechnung_TP5_Rechnung_Rechnungsdatum_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Sammelrechnung_TP5_Rechnung_Rechnungsdatum_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Sammelrechnung_TP5_Rechnung_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Sammelrechnung_TP5_Rechnung_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Sammelrechnung_TP5_Rechnung_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Sammelrechnung_TP5_Rechnung_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_SoftwareVersionResponse", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _SoftwareVersionResponse
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_System_Meldung_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _System_Meldung_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_UmsatzDetails", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _UmsatzDetails
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_UmsatzEintrag", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _UmsatzEintrag
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Umsatz_Details_Datei_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Umsatz_Details_Datei_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Umsatz_Details_Datei_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Umsatz_Details_Datei_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Umsatz_Liste_Datei_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Umsatz_Liste_Datei_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Umsatz_Liste_Datei_Response", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Umsatz_Liste_Datei_Response
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Umsatz_Liste_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Umsatz_Liste_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Upload_Sammelrechnung_EDIFACT_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Upload_Sammelrechnung_EDIFACT_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Upload_Sammelrechnung_EDIFACT_TP3_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Upload_Sammelrechnung_EDIFACT_TP3_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Upload_Sammelrechnung_EDIFACT_TP5_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Upload_Sammelrechnung_EDIFACT_TP5_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Upload_Sammelrechnung_XML_TP3_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Upload_Sammelrechnung_XML_TP3_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Upload_Sammelrechnung_XML_TP5_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Upload_Sammelrechnung_XML_TP5_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Versicherten_Liste_Request", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Versicherten_Liste_Request
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
+
+'''<remarks/>
+<System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+ System.Runtime.Serialization.DataContractAttribute(Name:="_Versicherter", [Namespace]:="http://www.obmerex.de")>  _
+Partial Public Class _Versicherter
+    Implements System.Runtime.Serialization.IExtensibleDataObject
+    
+    '''<remarks/>
+    Public Property ExtensionData As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+End Class
