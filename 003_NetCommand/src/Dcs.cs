@@ -1,3 +1,5 @@
+// Framing with the DCS server: the client sends its text in UTF-8 and ends its sending; the server
+// answers and closes the connection.
 using NetCommand;
 using System;
 using System.IO;
@@ -7,8 +9,7 @@ using System.Text;
 namespace NetRepository
 {
     /// <summary>
-    /// Talks to the DCS server. Framing: the client sends its text in UTF-8 and ends its sending;
-    /// the server answers and closes the connection.
+    /// Talks to the DCS server.
     /// </summary>
     static class Dcs
     {
