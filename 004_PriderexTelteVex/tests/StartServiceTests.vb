@@ -49,7 +49,7 @@ Public Class StartServiceTests
         info.EnvironmentVariables("MONO_EVENTLOG_TYPE") = "local:" & events
         Dim run = Process.Start(info)
         run.WaitForExit()
-        Return CSByte(If(run.ExitCode > 127, run.ExitCode - 256, run.ExitCode))
+        Return If(run.ExitCode > 127, run.ExitCode - 256, run.ExitCode)
     End Function
 
     Private Function ServiceState() As String

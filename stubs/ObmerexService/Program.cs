@@ -7,7 +7,6 @@
 using Obmerex.ServiceKunden;
 using System;
 using System.Collections.Generic;
-using System.IO;
 using System.Linq;
 using System.Net;
 using System.Reflection;

@@ -51,29 +51,9 @@ static unsigned short answer(unsigned char *resp, const char *data, size_t len, 
     return len + 2;
 }
 
-static signed char data(unsigned char *dad, unsigned short lenc, unsigned char *cmd, unsigned short *lenr, unsigned char *resp);
-
-signed char CT_data(unsigned short ctn, unsigned char *dad, unsigned char *sad, unsigned short lenc,
-                    unsigned char *cmd, unsigned short *lenr, unsigned char *resp)
+/* Answers cmd as the unit addressed does (to: 0 the card, 1 the terminal). */
+static signed char data(unsigned char to, unsigned short lenc, unsigned char *cmd, unsigned short *lenr, unsigned char *resp)
 {
-    unsigned char reply[258];
-    unsigned short len = sizeof reply;
-    if (ctn != opened || lenc < 4) return -1;
-    signed char rc = data(dad, lenc, cmd, &len, reply);
-    if (rc) return rc;
-    if (len > *lenr) return -11; /* ERR_MEMORY: the answer does not fit */
-    memcpy(resp, reply, len);
-    *lenr = len;
-    /* the reply goes back to the sender, from the unit addressed */
-    unsigned char to = *dad;
-    *dad = *sad;
-    *sad = to;
-    return 0;
-}
-
-static signed char data(unsigned char *dad, unsigned short lenc, unsigned char *cmd, unsigned short *lenr, unsigned char *resp)
-{
-    unsigned char to = *dad;
     if (cmd[0] == 0x20) {
         if (to != 1) { *lenr = answer(resp, "", 0, 0x6E, 0x00); return 0; }
         switch (cmd[1]) {
@@ -128,5 +108,23 @@ static signed char data(unsigned char *dad, unsigned short lenc, unsigned char *
     default:
         *lenr = answer(resp, "", 0, 0x6D, 0x00);
     }
+    return 0;
+}
+
+signed char CT_data(unsigned short ctn, unsigned char *dad, unsigned char *sad, unsigned short lenc,
+                    unsigned char *cmd, unsigned short *lenr, unsigned char *resp)
+{
+    unsigned char reply[258];
+    unsigned short len = sizeof reply;
+    if (ctn != opened || lenc < 4) return -1;
+    signed char rc = data(*dad, lenc, cmd, &len, reply);
+    if (rc) return rc;
+    if (len > *lenr) return -11; /* ERR_MEMORY: the answer does not fit */
+    memcpy(resp, reply, len);
+    *lenr = len;
+    /* the reply goes back to the sender, from the unit addressed */
+    unsigned char to = *dad;
+    *dad = *sad;
+    *sad = to;
     return 0;
 }
