@@ -92,13 +92,22 @@ Public Class CardTerminal
         targs(1) = dad
         targs(2) = sad
         targs(3) = lenc
-        targs(4) = VarPtr(cmd)
-        ' DynamicInvoke writes the driver's ByRef results back into targs, so the received
-        ' length is copied out of targs(5) after the call.
-        targs(5) = lenr
-        targs(6) = VarPtr(resp)
-        ' Funktion aufrufen indem die Laufzeit (Runtime) aktiviert wird.
-        rValue = delFunction.DynamicInvoke(targs)
+        ' VarPtr's own pin ends when it returns, so cmd and resp stay pinned here until the
+        ' driver has returned; otherwise the garbage collector may move them during the call.
+        Dim cmdPin As GCHandle = GCHandle.Alloc(cmd, GCHandleType.Pinned)
+        Dim respPin As GCHandle = GCHandle.Alloc(resp, GCHandleType.Pinned)
+        Try
+            targs(4) = VarPtr(cmd)
+            ' DynamicInvoke writes the driver's ByRef results back into targs, so the received
+            ' length is copied out of targs(5) after the call.
+            targs(5) = lenr
+            targs(6) = VarPtr(resp)
+            ' Funktion aufrufen indem die Laufzeit (Runtime) aktiviert wird.
+            rValue = delFunction.DynamicInvoke(targs)
+        Finally
+            cmdPin.Free()
+            respPin.Free()
+        End Try
         ' das Ergebnis in ein Byte konvertieren
         lenr = targs(5)
         Return rValue
@@ -183,8 +192,10 @@ Public Class CardTerminal
 
         Do
             ' An upper bound of 2048 gives 2049 bytes, one more than responseLength announces
-            ' to the driver.
+            ' to the driver. The driver sets responseLength to the count received, so each call
+            ' announces the buffer size anew.
             ReDim responseBuffer(CMD_BUFFER_LEN)
+            responseLength = CMD_BUFFER_LEN
             If Not response Is Nothing Then
                 ' Example: 258 bytes received so far gives bytes 1 and 2.
                 cmd(2) = response.Length \ 256
