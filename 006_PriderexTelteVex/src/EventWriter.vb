@@ -15,15 +15,17 @@ Public Class EventWriter
     ''' Entries default to the Error type.
     ''' </summary>
     Public Shared Sub Write(ByVal message As String, Optional ByVal eventLogEntryType As EventLogEntryType = EventLogEntryType.[Error])
-        Dim el As EventLog = New EventLog()
-        el.Source = EVENTSOURCE
-        el.WriteEntry(message, eventLogEntryType)
+        Using el As EventLog = New EventLog()
+            el.Source = EVENTSOURCE
+            el.WriteEntry(message, eventLogEntryType)
+        End Using
     End Sub
 
     Public Shared Sub Write(ByVal ex As Exception)
-        Dim el As EventLog = New EventLog()
-        el.Source = EVENTSOURCE
-        ' A blank line separates the message from the stack trace.
-        el.WriteEntry("Es ist ein Fehler aufgetreten: " & ex.Message & vbCrLf & vbCrLf & ex.StackTrace, EventLogEntryType.[Error])
+        Using el As EventLog = New EventLog()
+            el.Source = EVENTSOURCE
+            ' A blank line separates the message from the stack trace.
+            el.WriteEntry("Es ist ein Fehler aufgetreten: " & ex.Message & vbCrLf & vbCrLf & ex.StackTrace, EventLogEntryType.[Error])
+        End Using
     End Sub
 End Class

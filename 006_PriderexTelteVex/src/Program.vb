@@ -28,15 +28,16 @@ Public Module TestService
                 SystemName = MachineName
             End If
 
-            If SystemName = "(local)" Then SystemName = localMachine
+            If SystemName = "(local)" OrElse SystemName = "." Then SystemName = localMachine
             ipSQLServerName = Dns.GetHostEntry(SystemName)
 
             Dim hostExists = False
 
-            ' The host is local if any of its addresses matches one of this machine's.
+            ' The host is local if any of its addresses is a loopback address or matches one of
+            ' this machine's.
             For Each ipThis As IPAddress In ipThisMachine.AddressList
                 For Each ipSQL As IPAddress In ipSQLServerName.AddressList
-                    If ipSQL.Equals(ipThis) Then
+                    If ipSQL.Equals(ipThis) OrElse IPAddress.IsLoopback(ipSQL) Then
                         hostExists = True
                         Exit For
                     End If

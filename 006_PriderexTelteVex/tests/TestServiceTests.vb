@@ -19,6 +19,9 @@ Public Class TestServiceTests
     Public Sub TheLocalServiceRunningGivesZeroStoppedMinusOne()
         Assert.Equal(0, TestService("(local)"))
         Assert.Equal(-1, TestService("(local)", state:="Stopped"))
+        ' This machine under the other names a data source gives it.
+        Assert.Equal(0, TestService("localhost"))
+        Assert.Equal(0, TestService("."))
     End Sub
 
     <Fact>
