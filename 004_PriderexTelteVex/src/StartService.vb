@@ -10,14 +10,16 @@ Public Class EventWriter
         End If
     End Sub
     Public Shared Sub Write(ByVal message As String, Optional ByVal eventLogEntryType As EventLogEntryType = EventLogEntryType.Error)
-        Dim eventLog As New EventLog
-        eventLog.Source = EVENTSOURCE
-        eventLog.WriteEntry(message, eventLogEntryType)
+        Using eventLog As New EventLog
+            eventLog.Source = EVENTSOURCE
+            eventLog.WriteEntry(message, eventLogEntryType)
+        End Using
     End Sub
     Public Shared Sub Write(ByVal ex As Exception)
-        Dim eventLog As New EventLog
-        eventLog.Source = EVENTSOURCE
-        eventLog.WriteEntry("Es ist ein Fehler aufgetreten: " & ex.Message & ControlChars.NewLine & ControlChars.NewLine & ex.StackTrace, EventLogEntryType.Error)
+        Using eventLog As New EventLog
+            eventLog.Source = EVENTSOURCE
+            eventLog.WriteEntry("Es ist ein Fehler aufgetreten: " & ex.Message & ControlChars.NewLine & ControlChars.NewLine & ex.StackTrace, EventLogEntryType.Error)
+        End Using
     End Sub
 End Class
 Public Module StartService
@@ -171,22 +173,24 @@ Public Module StartService
         End Try
         If DoOpen Then
             Dim StartTickCount As Integer = 0
+            Dim LastError As SqlException = Nothing
             Do While connection.State <> ConnectionState.Open
                 If connection.State <> ConnectionState.Connecting Then
                     Try
                         connection.Open()
                     Catch ex As SqlException
-                        ' Error 4060 is rethrown at once; any other SqlException is swallowed and
-                        ' the open is retried.
+                        ' Error 4060 is rethrown at once; any other SqlException is kept and the
+                        ' open is retried.
                         If ex.Number = 4060 Then Throw ex
+                        LastError = ex
                     End Try
                     If connection.State = ConnectionState.Open Then Exit Do
                     ' The 60 s limit counts from the first failed attempt, so the total time is
-                    ' that attempt plus up to 60 s more.
+                    ' that attempt plus up to 60 s more; then the last error is thrown.
                     If StartTickCount = 0 Then
                         StartTickCount = Environment.TickCount
                     Else
-                        If (Environment.TickCount - StartTickCount) > 60000 Then Exit Do
+                        If (Environment.TickCount - StartTickCount) > 60000 Then Throw LastError
                     End If
                 End If
             Loop
