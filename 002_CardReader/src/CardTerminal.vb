@@ -204,7 +204,7 @@ Public Class CardTerminal
             ' The destination address is the enum value (ICC 0, CT 1). Source address 2 is the
             ' host.
             rc = CT_data(_ctn, CInt(dest), 2, cmd.Length, cmd, responseLength, responseBuffer)
-            ' Any nonzero return counts as failure and adds no bytes.
+            ' Any nonzero return counts as failure, adds no bytes and ends the loop.
             If rc Then
                 ReDim responseBuffer(-1)
             Else            ' gelesene daten ausgeben
@@ -218,7 +218,7 @@ Public Class CardTerminal
             Else
                 contentLength = 0
             End If
-        Loop While contentLength = &H6100
+        Loop While contentLength = &H6100 AndAlso rc = 0
 
         Return response
     End Function
