@@ -21,9 +21,9 @@ namespace WebApiSyncClient.Services
 
         public AuthenticationResponseModel Authenticate(UserCredentialsModel credentials, OfflineDb.Models.ClientModel client)
         {
-            var client1 = new RestClient();
-            client1.BaseUrl = new Uri(config.IdSrvBaseUrl);
-            client1.AddDefaultHeader("Content-Type", "application/x-www-form-urlencoded");
+            var restClient = new RestClient();
+            restClient.BaseUrl = new Uri(config.IdSrvBaseUrl);
+            restClient.AddDefaultHeader("Content-Type", "application/x-www-form-urlencoded");
 
             // Build request
             var request = new RestRequest("connect/token", Method.POST);
@@ -38,7 +38,7 @@ namespace WebApiSyncClient.Services
             request.AddParameter("acr_values", client.Id);
 
             // Status code is not checked; whatever body comes back is deserialized.
-            IRestResponse response = client1.Execute(request);
+            IRestResponse response = restClient.Execute(request);
 
             // If the content does not deserialize to an object, null is stored and GetAccessToken
             // then returns an empty string.
@@ -65,9 +65,9 @@ namespace WebApiSyncClient.Services
         /// </summary>
         public AuthenticationResponseModel RefreshAccessToken(string refreshToken)
         {
-            var client1 = new RestClient();
-            client1.BaseUrl = new Uri(config.IdSrvBaseUrl);
-            client1.AddDefaultHeader("Content-Type", "application/x-www-form-urlencoded");
+            var restClient = new RestClient();
+            restClient.BaseUrl = new Uri(config.IdSrvBaseUrl);
+            restClient.AddDefaultHeader("Content-Type", "application/x-www-form-urlencoded");
 
             // Build request
             var request = new RestRequest("connect/token", Method.POST);
@@ -76,7 +76,7 @@ namespace WebApiSyncClient.Services
             request.AddParameter("grant_type", "refresh_token");
             request.AddParameter("refresh_token", refreshToken);
 
-            IRestResponse response = client1.Execute(request);
+            IRestResponse response = restClient.Execute(request);
 
             var token = JsonConvert.DeserializeObject<AuthenticationResponseModel>(response.Content, config.SerializerSettings);
             _authenticationResponse = token;

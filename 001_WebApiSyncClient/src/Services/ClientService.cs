@@ -27,7 +27,7 @@ namespace WebApiSyncClient.Services
 
             // Any status other than 200 is reported as a ConnectionException, with no status or
             // body attached.
-            if (response.StatusCode != System.Net.HttpStatusCode.OK) throw new ConnectionException();
+            if (response.StatusCode != HttpStatusCode.OK) throw new ConnectionException();
 
             // The JSON body is read as a list of instance models.
             return JsonConvert.DeserializeObject<List<ClientModel>>(response.Content, config.SerializerSettings);
