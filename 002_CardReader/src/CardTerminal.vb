@@ -49,11 +49,9 @@ Public Class CardTerminal
         ' Funktion Ausführen
         Dim delFunction As System.Delegate = Marshal.GetDelegateForFunctionPointer(lpProcAddress, GetType(Init))
 
-        Dim rValue As Object
         ' Funktion aufrufen indem die Laufzeit (Runtime) aktiviert wird.
-        rValue = delFunction.DynamicInvoke(ctn, port)
         ' das Ergebnis in ein Byte konvertieren
-        Return rValue
+        Return delFunction.DynamicInvoke(ctn, port)
     End Function
 
     Private Overloads Function CT_close(ByVal ctn As Integer) As Byte
@@ -64,11 +62,9 @@ Public Class CardTerminal
         ' Funktion Ausführen
         Dim delFunction As System.Delegate = Marshal.GetDelegateForFunctionPointer(lpProcAddress, GetType(Close))
 
-        Dim rValue As Object
         ' Funktion aufrufen indem die Laufzeit (Runtime) aktiviert wird.
-        rValue = delFunction.DynamicInvoke(ctn)
         ' das Ergebnis in ein Byte konvertieren
-        Return rValue
+        Return delFunction.DynamicInvoke(ctn)
     End Function
 
     Private Overloads Function CT_data(ByVal ctn As Integer, ByRef dad As Integer, _
@@ -78,10 +74,6 @@ Public Class CardTerminal
 
         Dim rValue As Object
         Dim targs(6) As Object
-        Dim respCH(1) As Byte
-
-
-        ' The call specifies SW1,SW2, two bytes.
 
         ' Pointer auf die DLL-Funktion Ermitteln
         lpProcAddress = GetProcAddress(ModuleHandle, "CT_data")
@@ -126,23 +118,15 @@ Public Class CardTerminal
     ''' Request and for CloseReader, since all calls pass _ctn.
     ''' </summary>
     Public Function InitReader() As Integer
-        Dim result As Integer
-
         If Port = 0 Then
             Throw New Exception("Es ist ein Fehler beim Initialisieren des Kartenlesers aufgetreten: Kein Port angegeben.")
         End If
 
-        result = CT_Init(_ctn, Me.Port)
-
-        Return result
+        Return CT_Init(_ctn, Me.Port)
     End Function
 
     Public Function CloseReader() As Integer
-        Dim result As Integer
-
-        result = CT_close(_ctn)
-
-        Return result
+        Return CT_close(_ctn)
     End Function
 
     'Card terminal modus (mobil or stationaer)
@@ -169,11 +153,7 @@ Public Class CardTerminal
     End Property
 
     Public Function Request(ByVal cmd As CommandCollection.CommandListEnumeration) As Byte()
-        Dim resp As Byte() = Nothing
-
-        resp = Request(CardReader.CommandCollection.Command(cmd), CommandCollection.DefaultTarget(cmd))
-
-        Return resp
+        Return Request(CommandCollection.Command(cmd), CommandCollection.DefaultTarget(cmd))
     End Function
 
     ''' <summary>

@@ -80,7 +80,7 @@ Friend Class frmProcess
     ''' A user close acts like the cancel button: it sets bCanceled, and the form closes only once
     ''' an error is shown.
     ''' </summary>
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmProcess_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Not Me.bCanceled Then
             e.Cancel = True
             btnCancel_Click(sender, e)
