@@ -94,7 +94,7 @@ Public Module StartService
                     Return 0
                 Else
                     MessageBox.Show("Der Datenbankdienst " & ServiceName & " konnte nicht gestartet werden. Bitte starten Sie den Computer neu." & ControlChars.CrLf &
-                                    "Sollte das Problem dann immer noch bestehen, kontaktieren Sie bitte den Support unter 01234/56789-000.", "Datenbankdienst prüfen",
+                                    SupportText, "Datenbankdienst prüfen",
                                     MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Return -1
                 End If
@@ -113,20 +113,20 @@ Public Module StartService
         If dataSource > "" Then
             ' Values are wrapped in double quotes so a semicolon inside them does not split the
             ' key.
-            ConnectionString = ConnectionString & "Data Source=" & Chr(34) & dataSource & Chr(34) & ";"
+            ConnectionString = ConnectionString & "Data Source=" & ControlChars.Quote & dataSource & ControlChars.Quote & ";"
         Else
             Return ""
         End If
         If initialCatalog > "" Then
-            ConnectionString = ConnectionString & "Initial Catalog=" & Chr(34) & initialCatalog & Chr(34) & ";"
+            ConnectionString = ConnectionString & "Initial Catalog=" & ControlChars.Quote & initialCatalog & ControlChars.Quote & ";"
         Else
             Return ""
         End If
         If userId > "" Then
-            ConnectionString = ConnectionString & "User Id=" & Chr(34) & userId & Chr(34) & ";"
+            ConnectionString = ConnectionString & "User Id=" & ControlChars.Quote & userId & ControlChars.Quote & ";"
         End If
         If password > "" Then
-            ConnectionString = ConnectionString & "Password=" & Chr(34) & password & Chr(34) & ";"
+            ConnectionString = ConnectionString & "Password=" & ControlChars.Quote & password & ControlChars.Quote & ";"
         End If
         ' SSPI is added only when both are empty; a password without a user id gets neither.
         If (userId = "") And (password = "") Then
@@ -145,7 +145,7 @@ Public Module StartService
             DoClose = OpenConnection(DBConnection)
         Catch ex As Exception
 #If DEBUG Then
-            MessageBox.Show("SQL-Server Datenbankverbindung konnte nicht geöffnet werden" & Chr(13) & Chr(13) & ex.Message,
+            MessageBox.Show("SQL-Server Datenbankverbindung konnte nicht geöffnet werden" & ControlChars.Cr & ControlChars.Cr & ex.Message,
                             "Start", MessageBoxButtons.OK, MessageBoxIcon.Information)
 #End If
             Return 1
@@ -154,8 +154,7 @@ Public Module StartService
         Return 0
     End Function
     Public Sub CloseConnection(connection As SqlConnection)
-        ' Zero is ConnectionState.Closed, so only a connection that is not closed gets closed.
-        If connection.State <> 0 Then connection.Close()
+        If connection.State <> ConnectionState.Closed Then connection.Close()
     End Sub
     Public Function OpenConnection(connection As SqlConnection) As Boolean
         Dim DoOpen As Boolean = True
