@@ -14,7 +14,7 @@ Public Class EventWriter
     ''' <summary>
     ''' Entries default to the Error type.
     ''' </summary>
-    Public Shared Sub Write(ByVal message As String, Optional ByVal eventLogEntryType As EventLogEntryType = EventLogEntryType.[Error])
+    Public Shared Sub Write(ByVal message As String, Optional ByVal eventLogEntryType As EventLogEntryType = EventLogEntryType.Error)
         Using el As EventLog = New EventLog()
             el.Source = EVENTSOURCE
             el.WriteEntry(message, eventLogEntryType)
@@ -25,7 +25,7 @@ Public Class EventWriter
         Using el As EventLog = New EventLog()
             el.Source = EVENTSOURCE
             ' A blank line separates the message from the stack trace.
-            el.WriteEntry("Es ist ein Fehler aufgetreten: " & ex.Message & vbCrLf & vbCrLf & ex.StackTrace, EventLogEntryType.[Error])
+            el.WriteEntry("Es ist ein Fehler aufgetreten: " & ex.Message & vbCrLf & vbCrLf & ex.StackTrace, EventLogEntryType.Error)
         End Using
     End Sub
 End Class
